@@ -614,8 +614,6 @@ Public Class mainForm
         If yearInteger = 0 Then
 
             yearInteger = lastCalculatedYearInteger
-            calculateStartJulianDateOutput(sender, e)
-            calculateStopJulianDateOutput(sender, e)
 
         ElseIf yearInteger < OCTOBER_Integer Then
             yearErrorInteger = lastCalculatedYearInteger - 5

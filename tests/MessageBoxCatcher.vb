@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -20,7 +18,7 @@ Friend Class MessageBoxCatcher
     Private Sub pollTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles pollTimer.Tick
         For Each box As Form In Application.OpenForms.OfType(Of Form)().ToList()
             If box.GetType().Name = "MessageBoxForm" Then
-                Dim textField As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Dim textField As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Shown.Add(box.Text & " " & CStr(textField.GetValue(box)))
                 box.Close()
             End If
