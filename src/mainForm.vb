@@ -351,7 +351,7 @@ Public Class mainForm
 
         ' isLeapYear refers to the start year and isThisLeapYear to the stop year. Each is used
         ' when that year is the earlier one.
-        yearDifferenceInteger = CDec(startYearNumberInteger Mod 4)
+        yearDifferenceInteger = CDec(startYearNumberInteger Mod If(startYearNumberInteger Mod 100 = 0, 400, 4))
 
         If yearDifferenceInteger > 0D Then
             isLeapYear = False
@@ -359,7 +359,7 @@ Public Class mainForm
             isLeapYear = True
         End If
 
-        yearDifferenceInteger = CDec(stopYearNumberInteger Mod 4)
+        yearDifferenceInteger = CDec(stopYearNumberInteger Mod If(stopYearNumberInteger Mod 100 = 0, 400, 4))
 
         If yearDifferenceInteger > 0D Then
             isThisLeapYear = False
@@ -384,7 +384,7 @@ Public Class mainForm
         If stopYearInteger = startDayOfTheYearInteger Then
             daysOfTheYearInteger = 1
             yearNumberInteger = stopYearInteger
-            yearDifferenceDecimal = CDec(yearNumberInteger Mod 4)
+            yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
 
             If yearDifferenceDecimal = 0D Then
                 numberOfLeapYearsInteger = 1
@@ -393,7 +393,7 @@ Public Class mainForm
         ElseIf startYearInteger = stopDayOfTheYearInteger Then
             daysOfTheYearInteger = 1
             yearNumberInteger = startYearInteger
-            yearDifferenceDecimal = CDec(yearNumberInteger Mod 4)
+            yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
 
             If yearDifferenceDecimal = 0D Then
                 numberOfLeapYearsInteger = 1
@@ -403,7 +403,7 @@ Public Class mainForm
 
             For yearNumberInteger = startDayOfTheYearInteger To stopYearInteger
                 daysOfTheYearInteger = daysOfTheYearInteger + 1
-                yearDifferenceDecimal = CDec(yearNumberInteger Mod 4)
+                yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
 
                 If yearDifferenceDecimal = 0D Then
                     numberOfLeapYearsInteger = numberOfLeapYearsInteger + 1
@@ -415,7 +415,7 @@ Public Class mainForm
 
             For yearNumberInteger = stopDayOfTheYearInteger To startYearInteger
                 daysOfTheYearInteger = daysOfTheYearInteger + 1
-                yearDifferenceDecimal = CDec(yearNumberInteger Mod 4)
+                yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
 
                 If yearDifferenceDecimal = 0D Then
                     numberOfLeapYearsInteger = numberOfLeapYearsInteger + 1
@@ -617,18 +617,18 @@ Public Class mainForm
 
         ElseIf yearInteger < OCTOBER_Integer Then
             yearErrorInteger = lastCalculatedYearInteger - 5
-            yearErrorInteger = Convert.ToInt16(yearErrorInteger / 10)
+            yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 10, MidpointRounding.AwayFromZero))
             yearErrorInteger = yearErrorInteger * 10
             yearInteger = yearInteger + yearErrorInteger
 
         ElseIf yearInteger < 100 Then
             yearErrorInteger = lastCalculatedYearInteger - 50
-            yearErrorInteger = Convert.ToInt16(yearErrorInteger / 100)
+            yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 100, MidpointRounding.AwayFromZero))
             yearErrorInteger = yearErrorInteger * 100
             yearInteger = yearInteger + yearErrorInteger
         ElseIf yearInteger < 1000 Then
             yearErrorInteger = lastCalculatedYearInteger - 500
-            yearErrorInteger = Convert.ToInt16(yearErrorInteger / 1000)
+            yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 1000, MidpointRounding.AwayFromZero))
             yearErrorInteger = yearErrorInteger * 1000
             yearInteger = yearInteger + yearErrorInteger
         Else
@@ -654,7 +654,7 @@ Public Class mainForm
             dayOfTheYearInteger = DAYS_IN_THE_YEAR_Integer
         End If
 
-        dayLeapYearError = CDec(yearInteger Mod 4)
+        dayLeapYearError = CDec(yearInteger Mod If(yearInteger Mod 100 = 0, 400, 4))
 
         If dayLeapYearError = 0D Then isLeapYear = True Else isLeapYear = False
 
@@ -1014,9 +1014,9 @@ Public Class mainForm
                 jdInteger = jdInteger + 0
         End Select
 
-        ' Leap years are taken as every year divisible by 4. The extra February day counts only
-        ' for months after February.
-        dayLeapYearError = CDec(yearInteger Mod 4)
+        ' Leap years follow the Gregorian calendar: every year divisible by 4, but a century year
+        ' only when divisible by 400. The extra February day counts only for months after February.
+        dayLeapYearError = CDec(yearInteger Mod If(yearInteger Mod 100 = 0, 400, 4))
 
         If dayLeapYearError = 0D Then
             isLeapYear = True
@@ -1262,7 +1262,7 @@ Public Class mainForm
         Try
             julianDateInteger = Integer.Parse(julianDateString)
         Catch ex As Exception
-            MessageBox.Show("Problems with Entered Date.", "Julian Date Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If julianDateString <> "" Then MessageBox.Show("Problems with Entered Date.", "Julian Date Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             julianDateInteger = MAXIMUM_DATE_Integer
             stopJulianDateTextBox.Text = MAXIMUM_DATE_Integer.ToString
 

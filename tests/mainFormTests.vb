@@ -53,6 +53,9 @@ Public Class mainFormTests
     <InlineData("12/31/2023", "1/1/2025", "The Difference is (367 Days) or (52.43 Weeks) or (1.00 Years).")>
     <InlineData("1/1/2025", "12/31/2023", "The Difference is (367 Days) or (52.43 Weeks) or (1.00 Years).")>
     <InlineData("6/1/2021", "6/1/2021", "")>
+    <InlineData("2/28/1900", "3/1/1900", "The Difference is 1 Days.")>
+    <InlineData("1/1/1901", "1/1/1900", "The Difference is (365 Days) or (52.14 Weeks).")>
+    <InlineData("7/4/1776", "12/25/2026", "The Difference is (91484 Days) or (13,069.14 Weeks) or (250.48 Years).")>
     Public Sub PickersShowTheDifference(ByVal startDate As String, ByVal stopDate As String, ByVal expected As String)
         form.startDateTimePicker.Value = Date.Parse(startDate, Globalization.CultureInfo.InvariantCulture)
         form.stopDateTimePicker.Value = Date.Parse(stopDate, Globalization.CultureInfo.InvariantCulture)
@@ -80,6 +83,7 @@ Public Class mainFormTests
     <InlineData("100", "2023100", "")>
     <InlineData("24100", "2024100", "")>
     <InlineData("5100", "2025100", "")>
+    <InlineData("1900060", "1900060", "")>
     <InlineData("2023400", "2023365", "Day Conversion Error Too many days in the year, 400 Converted to 365")>
     <InlineData("2023000", "2023001", "Day Conversion Error 000 Day Converted to 001")>
     <InlineData("1700100", "1776186", "Julian Date Error: Year can not be less than 1776.|Date Error: Date can not be less than 1776186.")>
@@ -94,6 +98,24 @@ Public Class mainFormTests
         Assert.Equal(expected, form.startJulianDateTextBox.Text)
         Assert.Equal(expected, (form.startDateTimePicker.Value.Year * 1000 + form.startDateTimePicker.Value.DayOfYear).ToString)
         Assert.Equal(shown, String.Join("|", messages.Shown))
+    End Sub
+
+    <Fact>
+    Public Sub OneDigitYearKeepsTheDecadeOfALastYearEndingIn0()
+        form.startJulianDateTextBox.Text = "2030100"
+        form.fileCalculateDateMenuItem.PerformClick()
+        form.startJulianDateTextBox.Text = "5100"
+        form.fileCalculateDateMenuItem.PerformClick()
+        Assert.Equal("2035100", form.startJulianDateTextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EnteringTheStopBoxAgainShowsNoMessage()
+        form.stopJulianDateTextBox.Focus()
+        form.startJulianDateTextBox.Focus()
+        form.stopJulianDateTextBox.Focus()
+        Assert.Equal("", form.stopJulianDateTextBox.Text)
+        Assert.Empty(messages.Shown)
     End Sub
 
     <Fact>
