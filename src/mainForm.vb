@@ -137,11 +137,11 @@ Public Class mainForm
             startDateString = convertFromJulianDate(sender, e, startJulianDateString, lastStartYearInteger)
             ' Assigning a different Value raises ValueChanged, which recalculates this box and the
             ' difference before the lines below run.
-            startDateTimePicker.Value = Convert.ToDateTime(startDateString)
+            startDateTimePicker.Value = Convert.ToDateTime(startDateString, Globalization.CultureInfo.InvariantCulture)
 
             ' Converting the picker back normalizes the box: 2023400 becomes Dec 31, shown as
             ' 2023365.
-            dateTimeString = Convert.ToString(startDateTimePicker.Value)
+            dateTimeString = Convert.ToString(startDateTimePicker.Value, Globalization.CultureInfo.InvariantCulture)
             startDateInteger = ConvertToJulianDate(sender, e, dateTimeString)
 
             startJulianDateTextBox.Text = startDateInteger.ToString
@@ -159,9 +159,9 @@ Public Class mainForm
 
         If stopJulianDateString <> "" Then
             stopDateString = convertFromJulianDate(sender, e, stopJulianDateString, lastStopYearInteger)
-            stopDateTimePicker.Value = Convert.ToDateTime(stopDateString)
+            stopDateTimePicker.Value = Convert.ToDateTime(stopDateString, Globalization.CultureInfo.InvariantCulture)
 
-            dateTimeString = Convert.ToString(stopDateTimePicker.Value)
+            dateTimeString = Convert.ToString(stopDateTimePicker.Value, Globalization.CultureInfo.InvariantCulture)
             stopDateInteger = ConvertToJulianDate(sender, e, dateTimeString)
 
             stopJulianDateTextBox.Text = stopDateInteger.ToString
@@ -197,7 +197,7 @@ Public Class mainForm
 
         outputString = ""
 
-        dateTimeString = Convert.ToString(startDateTimePicker.Value)
+        dateTimeString = Convert.ToString(startDateTimePicker.Value, Globalization.CultureInfo.InvariantCulture)
 
         dateInteger = ConvertToJulianDate(sender, e, dateTimeString)
 
@@ -206,7 +206,7 @@ Public Class mainForm
             MessageBox.Show(outputString, "Date Error:", MessageBoxButtons.OK, _
                             MessageBoxIcon.Error)
             dateInteger = MINIMUM_DATE_Integer
-            startDateTimePicker.Value = Convert.ToDateTime(MINIMUM_DATE_String)
+            startDateTimePicker.Value = Convert.ToDateTime(MINIMUM_DATE_String, Globalization.CultureInfo.InvariantCulture)
 
         End If
 
@@ -215,7 +215,7 @@ Public Class mainForm
             MessageBox.Show(outputString, "Date Error:", MessageBoxButtons.OK, _
                             MessageBoxIcon.Error)
             dateInteger = MAXIMUM_DATE_Integer
-            startDateTimePicker.Value = Convert.ToDateTime(MAXIMUM_DATE_String)
+            startDateTimePicker.Value = Convert.ToDateTime(MAXIMUM_DATE_String, Globalization.CultureInfo.InvariantCulture)
         End If
 
         startJulianDateTextBox.Text = dateInteger.ToString
@@ -237,7 +237,7 @@ Public Class mainForm
 
         outputString = ""
 
-        dateTimeString = Convert.ToString(stopDateTimePicker.Value)
+        dateTimeString = Convert.ToString(stopDateTimePicker.Value, Globalization.CultureInfo.InvariantCulture)
 
         dateInteger = ConvertToJulianDate(sender, e, dateTimeString)
 
@@ -246,13 +246,13 @@ Public Class mainForm
             MessageBox.Show(outputString, "Date Errorrrrrr:", MessageBoxButtons.OK, _
                             MessageBoxIcon.Error)
             dateInteger = MINIMUM_DATE_Integer
-            stopDateTimePicker.Value = Convert.ToDateTime(MINIMUM_DATE_String)
+            stopDateTimePicker.Value = Convert.ToDateTime(MINIMUM_DATE_String, Globalization.CultureInfo.InvariantCulture)
         End If
 
         If dateInteger > MAXIMUM_DATE_Integer Then
             dateInteger = MAXIMUM_DATE_Integer
             stopJulianDateTextBox.Text = MAXIMUM_DATE_Integer.ToString
-            stopDateTimePicker.Value = Convert.ToDateTime(MAXIMUM_DATE_String)
+            stopDateTimePicker.Value = Convert.ToDateTime(MAXIMUM_DATE_String, Globalization.CultureInfo.InvariantCulture)
             outputString = "Date can not be greater than " & MAXIMUM_DATE_Integer & "."
             MessageBox.Show(outputString, "Date Errorrrrrrr:", MessageBoxButtons.OK, _
                 MessageBoxIcon.Error)
@@ -790,9 +790,8 @@ Public Class mainForm
             End If
         End If
 
-        ' Month and day are not zero-padded. Convert.ToDateTime reads this with the current
-        ' culture, so month-first order is assumed. The fixed time matches MINIMUM_DATE_String and
-        ' MAXIMUM_DATE_String.
+        ' Month and day are not zero-padded. Callers read this with the invariant culture, which
+        ' is month first. The fixed time matches MINIMUM_DATE_String and MAXIMUM_DATE_String.
         outputStringString = monthInteger.ToString & "/" & dayOfTheMonthInteger.ToString & "/" & yearInteger.ToString & _
                              " 10:52:46 AM"
 
@@ -1150,12 +1149,12 @@ Public Class mainForm
 
         stopDateTimePicker.Value = Now
 
-        dateString = Convert.ToString(startDateTimePicker.Value)
+        dateString = Convert.ToString(startDateTimePicker.Value, Globalization.CultureInfo.InvariantCulture)
         julianDateInteger = ConvertToJulianDate(sender, e, dateString)
 
         startJulianDateTextBox.Text = julianDateInteger.ToString
 
-        dateString = Convert.ToString(stopDateTimePicker.Value)
+        dateString = Convert.ToString(stopDateTimePicker.Value, Globalization.CultureInfo.InvariantCulture)
         julianDateInteger = ConvertToJulianDate(sender, e, dateString)
         stopJulianDateTextBox.Text = julianDateInteger.ToString
 

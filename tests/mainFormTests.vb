@@ -3,12 +3,14 @@ Public Class mainFormTests
 
     Private ReadOnly form As New mainForm
     Private ReadOnly messages As New MessageBoxCatcher
+    Private ReadOnly startCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
         form.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = startCulture
         messages.Dispose()
         For Each window As Form In Application.OpenForms.OfType(Of Form)().ToList()
             window.Dispose()
@@ -28,8 +30,14 @@ Public Class mainFormTests
         Assert.False(form.differenceLabel.Visible)
     End Sub
 
-    <Fact>
-    Public Sub EnteringABoxAndCalculatingSetsThePicker()
+    ''' <summary>
+    ''' The de-DE row writes dates day first with "." and has no AM designator.
+    ''' </summary>
+    <Theory>
+    <InlineData("")>
+    <InlineData("de-DE")>
+    Public Sub EnteringABoxAndCalculatingSetsThePicker(ByVal cultureName As String)
+        If cultureName <> "" Then Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(cultureName)
         form.startJulianDateTextBox.Focus()
         Assert.Equal("", form.startJulianDateTextBox.Text)
         Assert.True(form.calculateJulianDateButton.Visible)
