@@ -18,11 +18,11 @@ Partial Class mainForm
     Friend WithEvents stopDateTitleLabel As System.Windows.Forms.Label
     Friend WithEvents exitTimer As System.Windows.Forms.Timer
     Friend WithEvents differenceLabel As System.Windows.Forms.Label
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents resetSeparatorContextMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents julianDateTitleLabel As System.Windows.Forms.Label
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents exitSeparatorContextMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents fileResetStopDateMenuItem As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents fileResetSeparatorMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents fileResetStartDateMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents fileCalculateDateMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents helpAboutMenuItem As System.Windows.Forms.MenuItem
@@ -37,7 +37,7 @@ Partial Class mainForm
     Friend WithEvents stopJulianDateTextBox As System.Windows.Forms.TextBox
     Friend WithEvents helpCopyrightContextMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents helpAboutTheJulianDateFormatMenuItem As System.Windows.Forms.MenuItem
-    Friend WithEvents DateCalculatorContexMenu As System.Windows.Forms.ContextMenu
+    Friend WithEvents DateCalculatorContextMenu As System.Windows.Forms.ContextMenu
     Friend WithEvents helpAboutContextMenuItem As System.Windows.Forms.MenuItem
     Friend WithEvents thankYouLabel As System.Windows.Forms.Label
     Friend WithEvents resetStartDateContextMenuItem As System.Windows.Forms.MenuItem
@@ -65,7 +65,7 @@ Partial Class mainForm
         Me.MainMenu = New System.Windows.Forms.MainMenu
         Me.fileMenuItem = New System.Windows.Forms.MenuItem
         Me.fileCalculateDateMenuItem = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.fileResetSeparatorMenuItem = New System.Windows.Forms.MenuItem
         Me.fileResetStartDateMenuItem = New System.Windows.Forms.MenuItem
         Me.fileResetStopDateMenuItem = New System.Windows.Forms.MenuItem
         Me.fileSeparatorMenuItem = New System.Windows.Forms.MenuItem
@@ -75,14 +75,14 @@ Partial Class mainForm
         Me.helpAboutTheJulianDateFormatMenuItem = New System.Windows.Forms.MenuItem
         Me.helpCopyrightMenuItem = New System.Windows.Forms.MenuItem
         Me.helpUpperAndLowerLimitsMenuItem = New System.Windows.Forms.MenuItem
-        Me.DateCalculatorContexMenu = New System.Windows.Forms.ContextMenu
+        Me.DateCalculatorContextMenu = New System.Windows.Forms.ContextMenu
         Me.helpAboutContextMenuItem = New System.Windows.Forms.MenuItem
         Me.helpAboutJulianDateContextMenuItem = New System.Windows.Forms.MenuItem
         Me.helpCopyrightContextMenuItem = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
+        Me.resetSeparatorContextMenuItem = New System.Windows.Forms.MenuItem
         Me.resetStartDateContextMenuItem = New System.Windows.Forms.MenuItem
         Me.resetStopDateContextMenuItem = New System.Windows.Forms.MenuItem
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
+        Me.exitSeparatorContextMenuItem = New System.Windows.Forms.MenuItem
         Me.exitContextMenuItem = New System.Windows.Forms.MenuItem
         Me.exitTimer = New System.Windows.Forms.Timer(Me.components)
         Me.thankYouLabel = New System.Windows.Forms.Label
@@ -186,7 +186,7 @@ Partial Class mainForm
         'fileMenuItem
         '
         Me.fileMenuItem.Index = 0
-        Me.fileMenuItem.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.fileCalculateDateMenuItem, Me.MenuItem2, Me.fileResetStartDateMenuItem, Me.fileResetStopDateMenuItem, Me.fileSeparatorMenuItem, Me.fileExitMenuItem})
+        Me.fileMenuItem.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.fileCalculateDateMenuItem, Me.fileResetSeparatorMenuItem, Me.fileResetStartDateMenuItem, Me.fileResetStopDateMenuItem, Me.fileSeparatorMenuItem, Me.fileExitMenuItem})
         Me.fileMenuItem.Text = "&File"
         '
         'fileCalculateDateMenuItem
@@ -194,10 +194,10 @@ Partial Class mainForm
         Me.fileCalculateDateMenuItem.Index = 0
         Me.fileCalculateDateMenuItem.Text = "&Calculate Date (from the Julian Date)"
         '
-        'MenuItem2
+        'fileResetSeparatorMenuItem
         '
-        Me.MenuItem2.Index = 1
-        Me.MenuItem2.Text = "-"
+        Me.fileResetSeparatorMenuItem.Index = 1
+        Me.fileResetSeparatorMenuItem.Text = "-"
         '
         'fileResetStartDateMenuItem
         '
@@ -245,9 +245,9 @@ Partial Class mainForm
         Me.helpUpperAndLowerLimitsMenuItem.Index = 3
         Me.helpUpperAndLowerLimitsMenuItem.Text = "&Upper and Lower Limits"
         '
-        'DateCalculatorContexMenu
+        'DateCalculatorContextMenu
         '
-        Me.DateCalculatorContexMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.helpAboutContextMenuItem, Me.helpAboutJulianDateContextMenuItem, Me.helpCopyrightContextMenuItem, Me.helpUpperAndLowerLimitsContextMenuItem, Me.MenuItem3, Me.resetStartDateContextMenuItem, Me.resetStopDateContextMenuItem, Me.MenuItem1, Me.exitContextMenuItem})
+        Me.DateCalculatorContextMenu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.helpAboutContextMenuItem, Me.helpAboutJulianDateContextMenuItem, Me.helpCopyrightContextMenuItem, Me.helpUpperAndLowerLimitsContextMenuItem, Me.resetSeparatorContextMenuItem, Me.resetStartDateContextMenuItem, Me.resetStopDateContextMenuItem, Me.exitSeparatorContextMenuItem, Me.exitContextMenuItem})
         '
         'helpAboutContextMenuItem
         '
@@ -264,10 +264,10 @@ Partial Class mainForm
         Me.helpCopyrightContextMenuItem.Index = 2
         Me.helpCopyrightContextMenuItem.Text = "Help - Copyright"
         '
-        'MenuItem3
+        'resetSeparatorContextMenuItem
         '
-        Me.MenuItem3.Index = 4
-        Me.MenuItem3.Text = "-"
+        Me.resetSeparatorContextMenuItem.Index = 4
+        Me.resetSeparatorContextMenuItem.Text = "-"
         '
         'resetStartDateContextMenuItem
         '
@@ -279,10 +279,10 @@ Partial Class mainForm
         Me.resetStopDateContextMenuItem.Index = 6
         Me.resetStopDateContextMenuItem.Text = "Reset Stop Date (to today's date)"
         '
-        'MenuItem1
+        'exitSeparatorContextMenuItem
         '
-        Me.MenuItem1.Index = 7
-        Me.MenuItem1.Text = "-"
+        Me.exitSeparatorContextMenuItem.Index = 7
+        Me.exitSeparatorContextMenuItem.Text = "-"
         '
         'exitContextMenuItem
         '
@@ -325,7 +325,7 @@ Partial Class mainForm
         Me.AcceptButton = Me.calculateJulianDateButton
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(584, 217)
-        Me.ContextMenu = Me.DateCalculatorContexMenu
+        Me.ContextMenu = Me.DateCalculatorContextMenu
         Me.Controls.Add(Me.authorLabel)
         Me.Controls.Add(Me.thankYouLabel)
         Me.Controls.Add(Me.stopJulianDateTextBox)

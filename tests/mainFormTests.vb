@@ -150,7 +150,7 @@ Public Class mainFormTests
 
     <Fact>
     Public Sub RightClickItemsReachTheMenuHandlers()
-        Assert.Same(form.DateCalculatorContexMenu, form.ContextMenu)
+        Assert.Same(form.DateCalculatorContextMenu, form.ContextMenu)
         form.startDateTimePicker.Value = New Date(2000, 1, 1)
         form.stopDateTimePicker.Value = New Date(2001, 1, 1)
         form.resetStartDateContextMenuItem.PerformClick()
