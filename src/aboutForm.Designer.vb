@@ -27,9 +27,9 @@ Partial Class aboutForm
     Friend WithEvents emailTitleLabel As System.Windows.Forms.Label
     Friend WithEvents emailLabel As System.Windows.Forms.Label
 
-    '注意:以下过程是 Windows Form 设计器所必需的
-    '可以使用 Windows Form 设计器修改此过程。  
-    '不要使用代码编辑器修改它。
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(aboutForm))

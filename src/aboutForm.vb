@@ -9,7 +9,7 @@ Public Class aboutForm
     Public Sub New()
         MyBase.New()
 
-        '此调用是 Windows Form 设计器所必需的。
+        'This call is required by the Windows Form Designer.
         InitializeComponent()
 
     End Sub
