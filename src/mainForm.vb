@@ -104,7 +104,7 @@ Public Class mainForm
     End Sub
 
 
-#Region "#Region Revised/Added Code"
+#Region "Calculations and Form Events"
 
 
     ''' <summary>
@@ -1168,7 +1168,7 @@ Public Class mainForm
 
 #End Region
 
-#Region "MenuStrip Events"
+#Region "Main Menu Events"
 
     Private Sub fileCalculateDateMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fileCalculateDateMenuItem.Click
         calculateJulianDateButton_Click(sender, e)
