@@ -615,7 +615,7 @@ Public Class mainForm
 
             yearInteger = lastCalculatedYearInteger
 
-        ElseIf yearInteger < OCTOBER_Integer Then
+        ElseIf yearInteger < 10 Then
             yearErrorInteger = lastCalculatedYearInteger - 5
             yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 10, MidpointRounding.AwayFromZero))
             yearErrorInteger = yearErrorInteger * 10
@@ -824,10 +824,9 @@ Public Class mainForm
 
         dateTimeStringPosition = 0
 
-        ' Reads characters 0 through 10 one at a time (OCTOBER_Integer serves as the number 10
-        ' here), enough for "MM/DD/YYYY" plus one. A non-digit, or a position past the end of a
-        ' short string, throws and is caught, and Asc("/") = 47 is stored as a separator marker.
-        ' No digit value 0 to 9 can equal it.
+        ' Reads characters 0 through 10 one at a time, enough for "MM/DD/YYYY" plus one. A
+        ' non-digit, or a position past the end of a short string, throws and is caught, and
+        ' Asc("/") = 47 is stored as a separator marker. No digit value 0 to 9 can equal it.
         Do
 
             Try
@@ -840,7 +839,7 @@ Public Class mainForm
 
             dateTimeStringPosition = dateTimeStringPosition + 1
 
-        Loop Until dateTimeStringPosition > OCTOBER_Integer
+        Loop Until dateTimeStringPosition > 10
 
 
         ' The year starts right after the second separator. That separator sits at position 3, 4
