@@ -274,20 +274,17 @@ Public Class mainForm
         Dim startDateYTDInteger As Integer
         Dim stopDateYTDInteger As Integer
 
-        Dim yearDifferenceInteger As Decimal
-        Dim yearDifferenceDecimal As Decimal
+        Dim leapYearRemainderInteger As Integer
         Dim yearNumberInteger As Integer
-        Dim yearDayInteger As Integer
-        Dim leapYearNumberInteger As Integer
 
         Dim outputString As String = ""
         Dim jdString As String = ""
 
-        Dim daysOfTheYearInteger As Integer
-        Dim startYearInteger As Integer
-        Dim startDayOfTheYearInteger As Integer
-        Dim stopYearInteger As Integer
-        Dim stopDayOfTheYearInteger As Integer
+        Dim yearsBetweenInteger As Integer
+        Dim yearBeforeStartInteger As Integer
+        Dim yearAfterStartInteger As Integer
+        Dim yearBeforeStopInteger As Integer
+        Dim yearAfterStopInteger As Integer
 
         Dim jdStringError As Exception
         Dim numberOfLeapYearsInteger As Integer
@@ -311,20 +308,17 @@ Public Class mainForm
         outputString = ""
         jdString = ""
 
-        Dim isLeapYear As Boolean = False
-        Dim isThisLeapYear As Boolean = False
+        Dim isStartLeapYear As Boolean = False
+        Dim isStopLeapYear As Boolean = False
 
 
-        leapYearNumberInteger = 0
         yearNumberInteger = 0
-        yearDayInteger = 0
 
         differenceInteger = 0
 
         numberOfLeapYearsInteger = 0
 
-        yearDifferenceInteger = 0D
-        yearDifferenceDecimal = 0D
+        leapYearRemainderInteger = 0
 
         Try
             jdString = startJulianDateTextBox.Text
@@ -349,75 +343,73 @@ Public Class mainForm
         stopYearYTDInteger = stopDateYTDInteger Mod 1000
         stopYearNumberInteger = Convert.ToInt16(stopDateYTDInteger / 1000)
 
-        ' isLeapYear refers to the start year and isThisLeapYear to the stop year. Each is used
-        ' when that year is the earlier one.
-        yearDifferenceInteger = CDec(startYearNumberInteger Mod If(startYearNumberInteger Mod 100 = 0, 400, 4))
+        ' Each flag is used below when its year is the earlier one.
+        leapYearRemainderInteger = startYearNumberInteger Mod If(startYearNumberInteger Mod 100 = 0, 400, 4)
 
-        If yearDifferenceInteger > 0D Then
-            isLeapYear = False
+        If leapYearRemainderInteger > 0 Then
+            isStartLeapYear = False
         Else
-            isLeapYear = True
+            isStartLeapYear = True
         End If
 
-        yearDifferenceInteger = CDec(stopYearNumberInteger Mod If(stopYearNumberInteger Mod 100 = 0, 400, 4))
+        leapYearRemainderInteger = stopYearNumberInteger Mod If(stopYearNumberInteger Mod 100 = 0, 400, 4)
 
-        If yearDifferenceInteger > 0D Then
-            isThisLeapYear = False
+        If leapYearRemainderInteger > 0 Then
+            isStopLeapYear = False
         Else
-            isThisLeapYear = True
+            isStopLeapYear = True
         End If
 
         numberOfLeapYearsInteger = 0
-        daysOfTheYearInteger = 0
+        yearsBetweenInteger = 0
 
-        ' startDayOfTheYearInteger and stopDayOfTheYearInteger hold the year after each date;
-        ' startYearInteger and stopYearInteger hold the year before. The branches count the whole
-        ' years strictly between into daysOfTheYearInteger, plus the leap years among them.
+        ' The branches count the whole years strictly between into yearsBetweenInteger, plus the
+        ' leap years among them.
         ' Example: 2020 to 2024 counts 2021..2023, which is 3 years and no leap year. Adjacent or
         ' equal years reach the last branch and count 0.
-        startDayOfTheYearInteger = startYearNumberInteger + 1
-        startYearInteger = startYearNumberInteger - 1
-        stopDayOfTheYearInteger = stopYearNumberInteger + 1
-        stopYearInteger = stopYearNumberInteger - 1
+        yearAfterStartInteger = startYearNumberInteger + 1
+        yearBeforeStartInteger = startYearNumberInteger - 1
+        yearAfterStopInteger = stopYearNumberInteger + 1
+        yearBeforeStopInteger = stopYearNumberInteger - 1
 
         ' Years two apart leave exactly one whole year between.
-        If stopYearInteger = startDayOfTheYearInteger Then
-            daysOfTheYearInteger = 1
-            yearNumberInteger = stopYearInteger
-            yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
+        If yearBeforeStopInteger = yearAfterStartInteger Then
+            yearsBetweenInteger = 1
+            yearNumberInteger = yearBeforeStopInteger
+            leapYearRemainderInteger = yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4)
 
-            If yearDifferenceDecimal = 0D Then
+            If leapYearRemainderInteger = 0 Then
                 numberOfLeapYearsInteger = 1
             End If
 
-        ElseIf startYearInteger = stopDayOfTheYearInteger Then
-            daysOfTheYearInteger = 1
-            yearNumberInteger = startYearInteger
-            yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
+        ElseIf yearBeforeStartInteger = yearAfterStopInteger Then
+            yearsBetweenInteger = 1
+            yearNumberInteger = yearBeforeStartInteger
+            leapYearRemainderInteger = yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4)
 
-            If yearDifferenceDecimal = 0D Then
+            If leapYearRemainderInteger = 0 Then
                 numberOfLeapYearsInteger = 1
             End If
 
-        ElseIf stopYearInteger > startDayOfTheYearInteger Then
+        ElseIf yearBeforeStopInteger > yearAfterStartInteger Then
 
-            For yearNumberInteger = startDayOfTheYearInteger To stopYearInteger
-                daysOfTheYearInteger = daysOfTheYearInteger + 1
-                yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
+            For yearNumberInteger = yearAfterStartInteger To yearBeforeStopInteger
+                yearsBetweenInteger = yearsBetweenInteger + 1
+                leapYearRemainderInteger = yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4)
 
-                If yearDifferenceDecimal = 0D Then
+                If leapYearRemainderInteger = 0 Then
                     numberOfLeapYearsInteger = numberOfLeapYearsInteger + 1
                 End If
             Next
 
 
-        ElseIf startYearInteger > stopDayOfTheYearInteger Then
+        ElseIf yearBeforeStartInteger > yearAfterStopInteger Then
 
-            For yearNumberInteger = stopDayOfTheYearInteger To startYearInteger
-                daysOfTheYearInteger = daysOfTheYearInteger + 1
-                yearDifferenceDecimal = CDec(yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4))
+            For yearNumberInteger = yearAfterStopInteger To yearBeforeStartInteger
+                yearsBetweenInteger = yearsBetweenInteger + 1
+                leapYearRemainderInteger = yearNumberInteger Mod If(yearNumberInteger Mod 100 = 0, 400, 4)
 
-                If yearDifferenceDecimal = 0D Then
+                If leapYearRemainderInteger = 0 Then
                     numberOfLeapYearsInteger = numberOfLeapYearsInteger + 1
                 End If
 
@@ -432,7 +424,7 @@ Public Class mainForm
         ' per whole year between and one per leap year. Example: 2023100 to 2024050 gives (365 -
         ' 100) + 50 = 315.
         If stopYearNumberInteger > startYearNumberInteger Then
-            If isLeapYear = False Then
+            If isStartLeapYear = False Then
 
                 differenceInteger = (stopYearYTDInteger + _
                                 (DAYS_IN_THE_YEAR_Integer - startYearYTDInteger))
@@ -446,13 +438,13 @@ Public Class mainForm
 
 
             differenceInteger = differenceInteger + _
-                (daysOfTheYearInteger * DAYS_IN_THE_YEAR_Integer)
+                (yearsBetweenInteger * DAYS_IN_THE_YEAR_Integer)
 
             differenceInteger = differenceInteger + numberOfLeapYearsInteger
 
 
         ElseIf startYearNumberInteger > stopYearNumberInteger Then
-            If isThisLeapYear = False Then
+            If isStopLeapYear = False Then
 
                 differenceInteger = (startYearYTDInteger + _
                                 (DAYS_IN_THE_YEAR_Integer - stopYearYTDInteger))
@@ -466,7 +458,7 @@ Public Class mainForm
 
 
             differenceInteger = differenceInteger + _
-                    (daysOfTheYearInteger * DAYS_IN_THE_YEAR_Integer)
+                    (yearsBetweenInteger * DAYS_IN_THE_YEAR_Integer)
 
             differenceInteger = differenceInteger + numberOfLeapYearsInteger
 
@@ -481,7 +473,7 @@ Public Class mainForm
                 differenceInteger = 0
             End If
 
-            daysOfTheYearInteger = 0
+            yearsBetweenInteger = 0
 
         End If
 
