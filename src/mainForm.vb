@@ -570,10 +570,10 @@ Public Class mainForm
         Dim jdInteger As Integer = 0
         Dim julianDateErrorException As Exception
         Dim outputString As String
-        Dim yearErrorInteger As Integer = 0
+        Dim baseYearInteger As Integer = 0
         Dim isLeapYear As Boolean = True
-        Dim dayLeapYearError As Decimal = 0D
-        Dim outputStringString As String = ""
+        Dim leapYearRemainderInteger As Integer = 0
+        Dim dateTimeString As String = ""
         dayOfTheYearInteger = 0
 
         outputString = ""
@@ -608,21 +608,21 @@ Public Class mainForm
             yearInteger = lastCalculatedYearInteger
 
         ElseIf yearInteger < 10 Then
-            yearErrorInteger = lastCalculatedYearInteger - 5
-            yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 10, MidpointRounding.AwayFromZero))
-            yearErrorInteger = yearErrorInteger * 10
-            yearInteger = yearInteger + yearErrorInteger
+            baseYearInteger = lastCalculatedYearInteger - 5
+            baseYearInteger = Convert.ToInt16(Math.Round(baseYearInteger / 10, MidpointRounding.AwayFromZero))
+            baseYearInteger = baseYearInteger * 10
+            yearInteger = yearInteger + baseYearInteger
 
         ElseIf yearInteger < 100 Then
-            yearErrorInteger = lastCalculatedYearInteger - 50
-            yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 100, MidpointRounding.AwayFromZero))
-            yearErrorInteger = yearErrorInteger * 100
-            yearInteger = yearInteger + yearErrorInteger
+            baseYearInteger = lastCalculatedYearInteger - 50
+            baseYearInteger = Convert.ToInt16(Math.Round(baseYearInteger / 100, MidpointRounding.AwayFromZero))
+            baseYearInteger = baseYearInteger * 100
+            yearInteger = yearInteger + baseYearInteger
         ElseIf yearInteger < 1000 Then
-            yearErrorInteger = lastCalculatedYearInteger - 500
-            yearErrorInteger = Convert.ToInt16(Math.Round(yearErrorInteger / 1000, MidpointRounding.AwayFromZero))
-            yearErrorInteger = yearErrorInteger * 1000
-            yearInteger = yearInteger + yearErrorInteger
+            baseYearInteger = lastCalculatedYearInteger - 500
+            baseYearInteger = Convert.ToInt16(Math.Round(baseYearInteger / 1000, MidpointRounding.AwayFromZero))
+            baseYearInteger = baseYearInteger * 1000
+            yearInteger = yearInteger + baseYearInteger
         Else
             ' year is good
             yearInteger = yearInteger
@@ -646,9 +646,9 @@ Public Class mainForm
             dayOfTheYearInteger = DAYS_IN_THE_YEAR_Integer
         End If
 
-        dayLeapYearError = CDec(yearInteger Mod If(yearInteger Mod 100 = 0, 400, 4))
+        leapYearRemainderInteger = yearInteger Mod If(yearInteger Mod 100 = 0, 400, 4)
 
-        If dayLeapYearError = 0D Then isLeapYear = True Else isLeapYear = False
+        If leapYearRemainderInteger = 0 Then isLeapYear = True Else isLeapYear = False
 
         ' The lookup walks down the cumulative table from December. The first value below the day
         ' gives the month, and the remainder gives the day of the month. Example: day 186 in a
@@ -784,10 +784,10 @@ Public Class mainForm
 
         ' Month and day are not zero-padded. Callers read this with the invariant culture, which
         ' is month first. The fixed time matches MINIMUM_DATE_String and MAXIMUM_DATE_String.
-        outputStringString = monthInteger.ToString & "/" & dayOfTheMonthInteger.ToString & "/" & yearInteger.ToString & _
+        dateTimeString = monthInteger.ToString & "/" & dayOfTheMonthInteger.ToString & "/" & yearInteger.ToString & _
                              " 10:52:46 AM"
 
-        Return outputStringString
+        Return dateTimeString
     End Function
 
     ''' <summary>
@@ -804,14 +804,14 @@ Public Class mainForm
         Dim monthInteger As Integer
         Dim dayOfTheMonthInteger As Integer
         Dim jdInteger As Integer
-        Dim dayLeapYearError As Decimal
+        Dim leapYearRemainderInteger As Integer
         Dim isLeapYear As Boolean
 
         yearInteger = 0
         monthInteger = 0
         dayOfTheMonthInteger = 0
         jdInteger = 0
-        dayLeapYearError = 0D
+        leapYearRemainderInteger = 0
         isLeapYear = False
 
         dateTimeStringPosition = 0
@@ -1006,9 +1006,9 @@ Public Class mainForm
 
         ' Leap years follow the Gregorian calendar: every year divisible by 4, but a century year
         ' only when divisible by 400. The extra February day counts only for months after February.
-        dayLeapYearError = CDec(yearInteger Mod If(yearInteger Mod 100 = 0, 400, 4))
+        leapYearRemainderInteger = yearInteger Mod If(yearInteger Mod 100 = 0, 400, 4)
 
-        If dayLeapYearError = 0D Then
+        If leapYearRemainderInteger = 0 Then
             isLeapYear = True
             If monthInteger > 2 Then
                 jdInteger = jdInteger + 1
