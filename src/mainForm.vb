@@ -656,7 +656,7 @@ Public Class mainForm
         If isLeapYear = False Then
             If dayOfTheYearInteger > DAYS_IN_THE_YEAR_Integer Then
                 monthInteger = DECEMBER_Integer
-                dayOfTheMonthInteger = 31
+                dayOfTheMonthInteger = THE_NUMBER_OF_DAYS_IN_DECEMBER_Integer
                 outputString = "Too many days in the year, " & dayOfTheYearInteger.ToString & _
                                " Converted to " & DAYS_IN_THE_YEAR_Integer.ToString
                 MessageBox.Show(outputString, "Day Conversion Error", MessageBoxButtons.OK, _
@@ -676,42 +676,42 @@ Public Class mainForm
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_OCTOBER_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_SEPTEMBER_Integer Then
-                monthInteger = 9
+                monthInteger = SEPTEMBER_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_SEPTEMBER_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_AUGUST_Integer Then
-                monthInteger = 8
+                monthInteger = AUGUST_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_AUGUST_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_JULY_Integer Then
-                monthInteger = 7
+                monthInteger = JULY_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_JULY_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_JUNE_Integer Then
-                monthInteger = 6
+                monthInteger = JUNE_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_JUNE_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_MAY_Integer Then
-                monthInteger = 5
+                monthInteger = MAY_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_MAY_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_APRIL_Integer Then
-                monthInteger = 4
+                monthInteger = APRIL_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_APRIL_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_MARCH_Integer Then
-                monthInteger = 3
+                monthInteger = MARCH_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_MARCH_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_FEBRUARY_Integer Then
-                monthInteger = 2
+                monthInteger = FEBRUARY_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_FEBRUARY_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_JANUARY_Integer Then
-                monthInteger = 1
+                monthInteger = JANUARY_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_JANUARY_Integer
             Else
-                monthInteger = 1
+                monthInteger = JANUARY_Integer
                 dayOfTheMonthInteger = 1
                 MessageBox.Show("000 Day Converted to 001", "Day Conversion Error", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -721,7 +721,7 @@ Public Class mainForm
 
             If dayOfTheYearInteger > DAYS_IN_THE_LEAP_YEAR_Integer Then
                 monthInteger = DECEMBER_Integer
-                dayOfTheMonthInteger = 31
+                dayOfTheMonthInteger = THE_NUMBER_OF_DAYS_IN_DECEMBER_Integer
                 outputString = "Too many days in the year, " & dayOfTheYearInteger.ToString & _
                                " Converted to " & DAYS_IN_THE_LEAP_YEAR_Integer.ToString
                 MessageBox.Show(outputString, "Day Conversion Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -739,42 +739,42 @@ Public Class mainForm
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_OCTOBER_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_SEPTEMBER_Integer Then
-                monthInteger = 9
+                monthInteger = SEPTEMBER_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_SEPTEMBER_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_AUGUST_Integer Then
-                monthInteger = 8
+                monthInteger = AUGUST_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_AUGUST_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_JULY_Integer Then
-                monthInteger = 7
+                monthInteger = JULY_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_JULY_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_JUNE_Integer Then
-                monthInteger = 6
+                monthInteger = JUNE_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_JUNE_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_MAY_Integer Then
-                monthInteger = 5
+                monthInteger = MAY_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_MAY_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_APRIL_Integer Then
-                monthInteger = 4
+                monthInteger = APRIL_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_APRIL_Integer
 
             ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_MARCH_Integer Then
-                monthInteger = 3
+                monthInteger = MARCH_Integer
                 dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_MARCH_Integer
 
-            ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_FEBRUARY_Integer Then
-                monthInteger = 2
-                dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_FEBRUARY_Integer
+            ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_FEBRUARY_Integer Then
+                monthInteger = FEBRUARY_Integer
+                dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_FEBRUARY_Integer
 
-            ElseIf dayOfTheYearInteger > DAYS_IN_YEAR_AS_OF_JANUARY_Integer Then
-                monthInteger = 1
-                dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_YEAR_AS_OF_JANUARY_Integer
+            ElseIf dayOfTheYearInteger > DAYS_IN_LEAP_YEAR_AS_OF_JANUARY_Integer Then
+                monthInteger = JANUARY_Integer
+                dayOfTheMonthInteger = dayOfTheYearInteger - DAYS_IN_LEAP_YEAR_AS_OF_JANUARY_Integer
             Else
-                monthInteger = 1
+                monthInteger = JANUARY_Integer
                 dayOfTheMonthInteger = 1
                 MessageBox.Show("000 Day Converted to 001", "Day Conversion Error", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
